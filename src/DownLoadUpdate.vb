@@ -27,6 +27,7 @@ Public Class DownLoadUpdate
             myUri = New System.Uri(Globals.Test_Site)
             RequestObj = System.Net.WebRequest.Create(myUri)
             FileResponse = RequestObj.GetResponse()
+            FileResponse.Close()
             Return True
         Catch ex As Exception
             Return False

@@ -101,13 +101,13 @@ Public Class frmOptions
         ' The base URL comes from the application settings, not the XML, so it is shown read-only.
         txtBase_Url.Text = System.Configuration.ConfigurationManager.AppSettings("Base_URL")
 
-        txtUpdate_FileName.Text = dsXML.Tables(0).Rows(0)("Update_FileName")
-        txtUser_Name.Text = dsXML.Tables(0).Rows(0)("User_Name")
-        txtUser_Auth.Text = dsXML.Tables(0).Rows(0)("User_Auth")
-        txtTest_Site.Text = dsXML.Tables(0).Rows(0)("Test_Site")
-        txtLocal_File.Text = dsXML.Tables(0).Rows(0)("Local_File")
-
         dsXML.Tables(0).Rows(0)("User_Auth") = (EncryptionString.DecryptStringMultiPass(dsXML.Tables(0).Rows(0)("User_Auth"), 3))
+        txtUpdate_FileName.DataBindings.Add("Text", dsXML.Tables(0), "Update_FileName", False, DataSourceUpdateMode.OnPropertyChanged)
+        txtUser_Name.DataBindings.Add("Text", dsXML.Tables(0), "User_Name", False, DataSourceUpdateMode.OnPropertyChanged)
+        txtUser_Auth.DataBindings.Add("Text", dsXML.Tables(0), "User_Auth", False, DataSourceUpdateMode.OnPropertyChanged)
+        txtTest_Site.DataBindings.Add("Text", dsXML.Tables(0), "Test_Site", False, DataSourceUpdateMode.OnPropertyChanged)
+        txtLocal_File.DataBindings.Add("Text", dsXML.Tables(0), "Local_File", False, DataSourceUpdateMode.OnPropertyChanged)
+
         ' Any other value selects neither source.
         If dsXML.Tables(0).Rows(0)("Source_Net") = "1" Then
             Call Select_Net()
