@@ -35,10 +35,10 @@ Public Class DownLoadUpdate
     End Function
 
     Public Function CheckNewVersion() As String
+        Dim HttpWResp As System.Net.HttpWebResponse = Nothing
         Try
             'Declare variables to be used
             Dim HttpWReq As System.Net.HttpWebRequest
-            Dim HttpWResp As System.Net.HttpWebResponse
             Dim MyStream As IO.Stream
             Dim StreamRead As IO.StreamReader
             Dim BufferRead As Char()
@@ -94,6 +94,7 @@ Public Class DownLoadUpdate
 
             'No connection to update server
         Catch ex As Exception
+            If Not HttpWResp Is Nothing Then HttpWResp.Close()
             Return "Error"
         End Try
     End Function
@@ -113,10 +114,10 @@ Public Class DownLoadUpdate
     End Function
 
     Public Function GetFileSize() As Boolean
+        Dim HttpWResp As System.Net.HttpWebResponse = Nothing
         Try
             'Declare variables to be used
             Dim HttpWReq As System.Net.HttpWebRequest
-            Dim HttpWResp As System.Net.HttpWebResponse
             Dim MyStream As IO.Stream
             Dim StreamRead As IO.StreamReader
             Dim BufferRead As Char()
@@ -144,7 +145,7 @@ Public Class DownLoadUpdate
             Count = StreamRead.Read(BufferRead, 0, 10240)
 
             Dim RawResponses As New [String](BufferRead, 0, Count)
-            Count = StreamRead.Read(BufferRead, 0, 10240)
+            RawResponses &= StreamRead.ReadToEnd()
 
             'Close the resources still being used
             StreamRead.Close()
@@ -184,15 +185,17 @@ Public Class DownLoadUpdate
             Return True
 
         Catch ex As Exception
+            If Not HttpWResp Is Nothing Then HttpWResp.Close()
             Return False
         End Try
     End Function
 
     Public Function DownLoadFile() As Boolean
+        Dim MyStream As IO.Stream = Nothing
+        Dim oWrite As IO.FileStream = Nothing
         Try
             Dim HttpWReq As System.Net.HttpWebRequest
             Dim HttpWResp As System.Net.HttpWebResponse
-            Dim MyStream As IO.Stream
             Dim Stream_size As Integer
             Dim Progress_Count As Integer
             Dim storeAll(50000000) As Byte
@@ -227,7 +230,7 @@ Public Class DownLoadUpdate
 
             End While
 
-            Dim oWrite As New IO.FileStream(Environment.GetEnvironmentVariable("temp") & "\" & Globals.Update_FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+            oWrite = New IO.FileStream(Environment.GetEnvironmentVariable("temp") & "\" & Globals.Update_FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
             oWrite.Write(storeAll, 0, Progress_Count)
             MyStream.Close()
             oWrite.Close()
@@ -235,6 +238,8 @@ Public Class DownLoadUpdate
             Return True
 
         Catch ex As Exception
+            If Not MyStream Is Nothing Then MyStream.Close()
+            If Not oWrite Is Nothing Then oWrite.Close()
             Return False
         End Try
     End Function
@@ -419,7 +424,12 @@ Public Class DownLoadUpdate
             Return True
 
         Catch ex As Exception
-            'Failure 
+            'Failure: log its cause where the log can be written
+            Try
+                WriteLog("Update failed! " & ex.Message)
+                CloseLog(False)
+            Catch
+            End Try
             Return False
         End Try
     End Function

@@ -30,7 +30,7 @@ Module InitialiseConfig
   Private Const COL_BASE_URL As String = "Base_Url"
 
   Private Const CONST_USER_NAME As String = "otiis_update"
-  Private Const CONST_USER_AUTH As String = "<update-password>"
+  Private ReadOnly CONST_USER_AUTH As String = ConfigurationManager.AppSettings(COL_USER_AUTH)
   Private Const CONST_UPDATE_FILENAME As String = "setup.exe"
   Private Const CONST_TEST_SITE As String = "http://www.google.com"
 
@@ -110,9 +110,10 @@ Module InitialiseConfig
   ''' </summary>
   Public Function Create_Config() As Boolean
 
+    Dim ConfigWriter As XmlTextWriter = Nothing
     Try
 
-      Dim ConfigWriter As New XmlTextWriter(Application.StartupPath & CONFIFFILENAME, Nothing)
+      ConfigWriter = New XmlTextWriter(Application.StartupPath & CONFIFFILENAME, Nothing)
 
       With ConfigWriter
         .Indentation = 4
@@ -147,6 +148,7 @@ Module InitialiseConfig
       End With
 
     Catch ex As Exception
+      If Not ConfigWriter Is Nothing Then ConfigWriter.Close()
       Return False
     End Try
 

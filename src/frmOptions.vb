@@ -97,6 +97,7 @@ Public Class frmOptions
         Catch ex As Exception
             Call PopUpMessage.DisplayPopUp(3, "Error loading config file! Please contact your local Helpdesk.")
             System.Windows.Forms.Application.Exit()
+            Exit Sub
         End Try
         ' The base URL comes from the application settings, not the XML, so it is shown read-only.
         txtBase_Url.Text = System.Configuration.ConfigurationManager.AppSettings("Base_URL")

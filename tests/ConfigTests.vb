@@ -10,6 +10,8 @@ Public Class ConfigTests
     Assert.Equal("1", Source_Net)
     Assert.Equal("<update-password>", User_Auth)
     Assert.DoesNotContain("update-password", File.ReadAllText(ConfigFile))
+    Dim Latin1 = Text.Encoding.GetEncoding(28591)
+    Assert.DoesNotContain(Latin1.GetString(Text.Encoding.Unicode.GetBytes(User_Auth)), Latin1.GetString(File.ReadAllBytes(GetType(DownLoadUpdate).Assembly.Location)))
     Assert.Equal("otiis_update", User_Name)
     Assert.Equal("http://localhost:8377/otiis/", Base_Url)
     Assert.Equal("OTIIS.exe", OTIISExeName)
