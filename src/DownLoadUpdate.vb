@@ -304,7 +304,7 @@ Public Class DownLoadUpdate
         End Try
     End Function
 
-    Private ReadOnly Property MySsystemDiagnostic() As ObretroLib.Utils.SystemDiagnostic
+    Private ReadOnly Property MySystemDiagnostic() As ObretroLib.Utils.SystemDiagnostic
         Get
             If _systemDiag Is Nothing Then
                 _systemDiag = New ObretroLib.Utils.SystemDiagnostic
@@ -315,7 +315,7 @@ Public Class DownLoadUpdate
 
     Public Function GetTotalDiskSpaceMB() As Integer
         Try
-            Return MySsystemDiagnostic.TotalDiskSpace
+            Return MySystemDiagnostic.TotalDiskSpace
         Catch ex As Exception
             Return 0
         End Try
@@ -323,7 +323,7 @@ Public Class DownLoadUpdate
 
     Public Function GetFreeDiskSpaceMB() As Integer
         Try
-            Return MySsystemDiagnostic.TotalFreeDiskSpace
+            Return MySystemDiagnostic.TotalFreeDiskSpace
         Catch ex As Exception
             Return 0
         End Try

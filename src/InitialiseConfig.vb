@@ -14,7 +14,7 @@ Module InitialiseConfig
   ''' <summary>
   ''' The leading backslash is needed because this is appended straight to Application.StartupPath.
   ''' </summary>
-  Private Const CONFIFFILENAME As String = "\OTIISUpdate.xml"
+  Private Const CONFIGFILENAME As String = "\OTIISUpdate.xml"
 
   Private Const CONFIGDATASET As String = "ConfigDataSet"
   Private Const TBL_CONFIG As String = "tblConfig"
@@ -46,7 +46,7 @@ Module InitialiseConfig
 
     Try
 
-      If File.Exists(Application.StartupPath & CONFIFFILENAME) Then
+      If File.Exists(Application.StartupPath & CONFIGFILENAME) Then
         Return True
       End If
 
@@ -66,7 +66,7 @@ Module InitialiseConfig
 
       Dim Config_DataSet As New DataSet
 
-      Config_DataSet.ReadXml(Application.StartupPath & CONFIFFILENAME)
+      Config_DataSet.ReadXml(Application.StartupPath & CONFIGFILENAME)
 
       If Application.ProductVersion = Config_DataSet.Tables(0).Rows(0).Item(COL_CONFIG_VERSION) Then
         Return True
@@ -87,9 +87,9 @@ Module InitialiseConfig
 
     Try
 
-      If (File.Exists(Application.StartupPath & CONFIFFILENAME) = True) Then
+      If (File.Exists(Application.StartupPath & CONFIGFILENAME) = True) Then
 
-        File.Delete(Application.StartupPath & CONFIFFILENAME)
+        File.Delete(Application.StartupPath & CONFIGFILENAME)
         Return True
 
       Else
@@ -113,7 +113,7 @@ Module InitialiseConfig
     Dim ConfigWriter As XmlTextWriter = Nothing
     Try
 
-      ConfigWriter = New XmlTextWriter(Application.StartupPath & CONFIFFILENAME, Nothing)
+      ConfigWriter = New XmlTextWriter(Application.StartupPath & CONFIGFILENAME, Nothing)
 
       With ConfigWriter
         .Indentation = 4
@@ -171,7 +171,7 @@ Module InitialiseConfig
 
     'Create new Dataset and import from file
     Dim Config_DataSet As New DataSet
-    Config_DataSet.ReadXml(Application.StartupPath & CONFIFFILENAME)
+    Config_DataSet.ReadXml(Application.StartupPath & CONFIGFILENAME)
 
     'Get Values from Config file
     Update_FileName = CType(Config_DataSet.Tables(0).Rows(0).Item(COL_UPDATE_FILENAME), String)
