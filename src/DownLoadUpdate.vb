@@ -10,11 +10,11 @@ Public Class DownLoadUpdate
     End Function
 
     Public Function GetInstallDate() As String
-        Dim Output As New IO.FileInfo(Application.StartupPath & "\" & Globals.OTIISExeName)
-        If Not Output.Exists Then
+        Dim InstalledFile As New IO.FileInfo(Application.StartupPath & "\" & Globals.OTIISExeName)
+        If Not InstalledFile.Exists Then
             Return "N/A"
         Else
-            Return Output.CreationTime.ToString
+            Return InstalledFile.CreationTime.ToString
         End If
     End Function
 

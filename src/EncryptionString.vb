@@ -10,14 +10,14 @@ Module EncryptionString
 
         DataKey = Gen_Cipher()
         For i = 1 To Len(DataIn)
-            Dim strOne As Integer = Asc(Mid$(DataIn, i, 1))
-            Dim strKey As Integer = Asc(Mid$(DataKey, i Mod Len(DataKey) + 1, 1))
-            Dim strCombine As Integer = strOne Xor strKey
-            Dim strTempCombine As String = Hex(strCombine)
-            If Len(strTempCombine) = 1 Then
-                strTempCombine = "0" & strTempCombine
+            Dim DataCode As Integer = Asc(Mid$(DataIn, i, 1))
+            Dim KeyCode As Integer = Asc(Mid$(DataKey, i Mod Len(DataKey) + 1, 1))
+            Dim XorCode As Integer = DataCode Xor KeyCode
+            Dim HexPair As String = Hex(XorCode)
+            If Len(HexPair) = 1 Then
+                HexPair = "0" & HexPair
             End If
-            DataStr = DataStr & strTempCombine
+            DataStr = DataStr & HexPair
 
         Next
 
@@ -32,12 +32,12 @@ Module EncryptionString
         DataKey = Gen_Cipher()
         For i = 1 To Len(DataIn) / 2
 
-            Dim strOne As Integer
-            strOne = Val("&H" & Mid$(DataIn, 2 * i - 1, 2))
+            Dim DataCode As Integer
+            DataCode = Val("&H" & Mid$(DataIn, 2 * i - 1, 2))
 
-            Dim strKey As Integer = Asc(Mid$(DataKey, i Mod Len(DataKey) + 1, 1))
-            Dim strCombine As Integer = strOne Xor strKey
-            DataStr = DataStr & Chr(strCombine)
+            Dim KeyCode As Integer = Asc(Mid$(DataKey, i Mod Len(DataKey) + 1, 1))
+            Dim XorCode As Integer = DataCode Xor KeyCode
+            DataStr = DataStr & Chr(XorCode)
         Next
         DecryptString = DataStr
 

@@ -173,20 +173,20 @@ Public Class frmUpdate
 
         TabPage2.Refresh()
 
-        ' The flag stays False unless VerifyUpdate returns True, so any failed verification
+        ' DownloadVerified stays False unless VerifyUpdate returns True, so any failed verification
         ' leads to the Retry branch.
-        Dim flag As Boolean
+        Dim DownloadVerified As Boolean
 
         ' verifies that filesize is correct
         If Download_Update.VerifyUpdate() = True Then
             Icon_DownloadTrue.Visible = True
-            flag = True
+            DownloadVerified = True
         Else
             Icon_DownloadFalse.Visible = True
         End If
 
         ' Check Download Completed
-        If flag = True Then
+        If DownloadVerified = True Then
             Label_DownloadText.ForeColor = Color.Black
             Label_DownloadText.Text = "Download completed successfully, press 'Next' to continue."
             Label_DownloadText.Visible = True
@@ -196,7 +196,7 @@ Public Class frmUpdate
             ' only to Retry or Exit.
             Button_Next.Enabled = True
             TabPage2.Refresh()
-        ElseIf flag = False Then
+        ElseIf DownloadVerified = False Then
             Label_DownloadText.Text = "Download failed !! Press 'Retry' to try again or 'Exit' to quit."
             Label_DownloadText.ForeColor = System.Drawing.Color.FromArgb(255, 0, 0)
             Label_DownloadText.Visible = True
@@ -312,17 +312,17 @@ Public Class frmUpdate
     ''' load routine for the resulting page runs even when no move happened, for example on Next
     ''' from the last page.
     ''' </summary>
-    Private Sub TabMove(ByVal TabMove As Integer)
+    Private Sub TabMove(ByVal Direction As Integer)
 
         ' move forward
-        If TabMove > 0 And TabControl.SelectedTab.TabIndex < TabControl.TabCount - 1 And Source_Net = "0" Then
+        If Direction > 0 And TabControl.SelectedTab.TabIndex < TabControl.TabCount - 1 And Source_Net = "0" Then
             ' A local source ("0") skips the Download page and jumps two pages, from Welcome
             ' (0) straight to Install (2). Nothing is downloaded or verified on that path.
             TabControl.SelectedTab = TabControl.TabPages(TabControl.SelectedTab.TabIndex + 2)
-        ElseIf TabMove > 0 And TabControl.SelectedTab.TabIndex < TabControl.TabCount - 1 Then
+        ElseIf Direction > 0 And TabControl.SelectedTab.TabIndex < TabControl.TabCount - 1 Then
             TabControl.SelectedTab = TabControl.TabPages(TabControl.SelectedTab.TabIndex + 1)
             ' move backwards 
-        ElseIf TabMove < 0 And TabControl.SelectedTab.TabIndex > 0 Then
+        ElseIf Direction < 0 And TabControl.SelectedTab.TabIndex > 0 Then
             TabControl.SelectedTab = TabControl.TabPages(TabControl.SelectedTab.TabIndex - 1)
         End If
 
