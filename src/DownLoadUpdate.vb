@@ -275,7 +275,7 @@ Public Class DownLoadUpdate
     End Function
 
     Public Sub GetLocalSize()
-        Globals.UpdateSize = CInt(FileLen(Globals.Local_File).ToString)
+        Globals.UpdateSize = CInt(FileLen(Globals.Local_File))
     End Sub
 
     Public Function CalcUpdateSizeKB() As String

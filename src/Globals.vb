@@ -28,7 +28,7 @@ Module Globals
       ' Read from the app settings on first use and kept; if the key is missing it stays Nothing
       ' and is read again on each call.
       If (_AppDescription Is Nothing) Then
-        _AppDescription = CType(ConfigurationManager.AppSettings("AppDescription"), String)
+        _AppDescription = ConfigurationManager.AppSettings("AppDescription")
       End If
       Return _AppDescription
     End Get

@@ -66,9 +66,9 @@ Public Class frmOptions
         OpenFileDialog.ShowDialog()
         ' After a cancel, FileName keeps any earlier choice.
         If OpenFileDialog.FileName <> String.Empty Then
-            dsXML.Tables(0).Rows(0)("Local_File") = OpenFileDialog.FileName.ToString
-            ' UpdateSize holds the file length in bytes as text, for example "524288".
-            UpdateSize = (FileLen(OpenFileDialog.FileName.ToString)).ToString
+            dsXML.Tables(0).Rows(0)("Local_File") = OpenFileDialog.FileName
+            ' UpdateSize holds the file length in bytes.
+            UpdateSize = FileLen(OpenFileDialog.FileName)
         End If
     End Sub
 

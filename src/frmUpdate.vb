@@ -68,7 +68,7 @@ Public Class frmUpdate
         ' get install date; if not present print error message
         Try
             ' Show Install Date
-            Label_DateNum.Text = Download_Update.GetInstallDate().ToString()
+            Label_DateNum.Text = Download_Update.GetInstallDate()
         Catch fnf As System.IO.FileNotFoundException
             Label_DateNum.Text = " N/A"
             Label_DateNum.ForeColor = System.Drawing.Color.Red
