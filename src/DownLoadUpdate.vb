@@ -5,8 +5,7 @@ Public Class DownLoadUpdate
     Private _systemDiag As ObretroLib.Utils.SystemDiagnostic
 
     Public Function GetInstalledVersion() As String
-        Dim FileInfo = FileVersionInfo.GetVersionInfo(Application.StartupPath & "\" & Globals.OTIISExeName)
-        Return FileInfo.FileVersion
+        Return FileVersionInfo.GetVersionInfo(Application.StartupPath & "\" & Globals.OTIISExeName).FileVersion
     End Function
 
     Public Function GetInstallDate() As String
@@ -57,9 +56,7 @@ Public Class DownLoadUpdate
             MyStream = HttpWResp.GetResponseStream
 
             'Define the Encoding
-            Dim myEncoding As System.Text.Encoding
-            myEncoding = System.Text.Encoding.GetEncoding("utf-8")
-            StreamRead = New IO.StreamReader(MyStream, myEncoding)
+            StreamRead = New IO.StreamReader(MyStream, System.Text.Encoding.GetEncoding("utf-8"))
             BufferRead = New [Char](10240) {}
 
             ' Read the first block of data into a buffer.
@@ -136,9 +133,7 @@ Public Class DownLoadUpdate
             MyStream = HttpWResp.GetResponseStream
 
             'Define the Encoding
-            Dim myEncoding As System.Text.Encoding
-            myEncoding = System.Text.Encoding.GetEncoding("utf-8")
-            StreamRead = New IO.StreamReader(MyStream, myEncoding)
+            StreamRead = New IO.StreamReader(MyStream, System.Text.Encoding.GetEncoding("utf-8"))
             BufferRead = New [Char](10240) {}
 
             ' Read the first block of data into a buffer.
@@ -213,8 +208,6 @@ Public Class DownLoadUpdate
             MyStream = HttpWResp.GetResponseStream
             Stream_size = storeAll.Length
 
-            Dim Progress_Size = 6500
-
             Dim iRead As Integer
 
             Progress_Count = 0
@@ -285,16 +278,13 @@ Public Class DownLoadUpdate
     Public Function LaunchUpdate() As Boolean
         Try
             If Globals.Source_Net = "1" Then
-                Dim ProcInfo As Process
-                ProcInfo = Process.Start(Environment.GetEnvironmentVariable("temp") & "\" & Globals.Update_FileName)
+                Process.Start(Environment.GetEnvironmentVariable("temp") & "\" & Globals.Update_FileName)
                 Return True
             ElseIf Globals.Source_Net = "0" Then
-                Dim ProcInfo As Process
-                ProcInfo = Process.Start(Globals.Local_File)
+                Process.Start(Globals.Local_File)
                 Return True
             ElseIf Globals.Source_Net = "3" Then
-                Dim ProcInfo As Process
-                ProcInfo = Process.Start(Environment.GetEnvironmentVariable("temp") & "\" & Globals.Update_FileName, "/silent")
+                Process.Start(Environment.GetEnvironmentVariable("temp") & "\" & Globals.Update_FileName, "/silent")
                 Return True
             Else
                 Return False
@@ -341,9 +331,7 @@ Public Class DownLoadUpdate
             WriteLog("Configuration file loaded")
 
             'Check for free disk space
-            Dim CheckDisk As Integer = GetFreeDiskSpaceMB()
-
-            If CheckDisk < 20 Then
+            If GetFreeDiskSpaceMB() < 20 Then
                 WriteLog("Update failed! Insufficent disk space!")
                 CloseLog(False)
                 Exit Function
